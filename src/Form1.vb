@@ -21,7 +21,9 @@ Public Class Form1
         Dim sFiles() As String
         Dim strHold As String
 
-        If Not chkSubDirs.Checked Then
+        If Not System.IO.Directory.Exists(txtDirStart.Text) Then
+            sFiles = New String() {}
+        ElseIf Not chkSubDirs.Checked Then
             sFiles = System.IO.Directory.GetFiles(txtDirStart.Text, "*.m00")
         Else
             sFiles = System.IO.Directory.GetFiles(txtDirStart.Text, "*.m00", IO.SearchOption.AllDirectories)
@@ -56,6 +58,8 @@ Public Class Form1
 
         ' The hidden checkbox is only checked after a file search found at least one file.
         If chkHasData.Checked Then
+            rtbProc.Clear()
+            rtbZip.Clear()
             sendit("Rem -- Looking for teqc.exe & zipit.exe to be in same directory as batch file")
             sendit("Rem -- IMPORTANT!!")
             sendit("Rem --")
@@ -106,12 +110,14 @@ Public Class Form1
                 Try
                     objWriter.Write(rtbProc.Text)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
                 Try
                     ' The zip section is written after every teqc line, so zipping only starts
                     ' once all conversions have run.
                     objWriter.Write(rtbZip.Text)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             End Using
         End If

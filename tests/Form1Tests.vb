@@ -85,6 +85,10 @@ Public Class Form1Tests
         GetFiles()
         Assert.Equal({"No Files found:", "Search Dir: " & strDir}, frmMain.lbFiles.Items.Cast(Of String)())
         Assert.False(frmMain.cmdProcess.Enabled)
+        Dim strMissing As String = Path.Combine(strDir, "missing")
+        frmMain.txtDirStart.Text = strMissing
+        frmMain.cmdGetFiles.PerformClick()
+        Assert.Equal({"No Files found:", "Search Dir: " & strMissing}, frmMain.lbFiles.Items.Cast(Of String)())
     End Sub
 
     <Fact>
