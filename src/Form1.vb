@@ -64,9 +64,9 @@ Public Class Form1
             sendit("Rem -- IMPORTANT!!")
             sendit("Rem --")
             ' Zip commands collect in their own box, behind a pause.
-            sz("CLS")
-            sz("Rem - Teqc process complete - Time to zip everything")
-            sz("Pause")
+            sendZip("CLS")
+            sendZip("Rem - Teqc process complete - Time to zip everything")
+            sendZip("Pause")
             For Each strDT As String In lbFiles.Items
                 If (File.Exists(strDT)) Then
                     dateC = File.GetCreationTime(strDT)
@@ -85,7 +85,7 @@ Public Class Form1
                     strCmd = "teqc -lei mdb +nav " & strNav & "," & StrGar & " " & strQuote & strDT & strQuote & " > " & strObs
                     sendit(strCmd)
                     strCmd = "zipit " & strObs
-                    sz(strCmd)
+                    sendZip(strCmd)
                 End If
             Next
             cmdSaveBatch.Enabled = True
@@ -97,7 +97,7 @@ Public Class Form1
         rtbProc.AppendText(strIn + vbNewLine)
     End Sub
 
-    Private Sub sz(ByVal strIn As String)
+    Private Sub sendZip(ByVal strIn As String)
         rtbZip.AppendText(strIn + vbNewLine)
     End Sub
 
