@@ -67,22 +67,22 @@ Public Class Form1
             sendZip("CLS")
             sendZip("Rem - Teqc process complete - Time to zip everything")
             sendZip("Pause")
-            For Each strDT As String In lbFiles.Items
-                If (File.Exists(strDT)) Then
-                    dateC = File.GetCreationTime(strDT)
+            For Each strFile As String In lbFiles.Items
+                If (File.Exists(strFile)) Then
+                    dateC = File.GetCreationTime(strFile)
                     ' The two-digit year of the file's creation time goes into each output
                     ' extension, giving names like site.yyn, site.yyg and site.yyo.
                     strYear = Format(dateC, "yy")
                     ' Drops the last four characters, the ".m00" extension, so "C:\gps\site.m00"
                     ' becomes "C:\gps\site".
-                    strLeft = Strings.Left(strDT, Len(strDT) - 4)
+                    strLeft = Strings.Left(strFile, Len(strFile) - 4)
                     ' Quotes keep paths with spaces intact inside the batch file.
                     strNav = strQuote & strLeft & "." & strYear & "n" & strQuote
                     StrGar = strQuote & strLeft & "." & strYear & "g" & strQuote
                     strObs = strQuote & strLeft & "." & strYear & "o" & strQuote
                     ' The observation output is teqc's standard output, redirected into the .o
                     ' file.
-                    strCmd = "teqc -lei mdb +nav " & strNav & "," & StrGar & " " & strQuote & strDT & strQuote & " > " & strObs
+                    strCmd = "teqc -lei mdb +nav " & strNav & "," & StrGar & " " & strQuote & strFile & strQuote & " > " & strObs
                     sendit(strCmd)
                     strCmd = "zipit " & strObs
                     sendZip(strCmd)
