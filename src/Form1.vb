@@ -53,7 +53,7 @@ Public Class Form1
         Dim strCmd As String
         Dim strLeft As String
         Dim dateC As Date
-        Dim strNav, StrGar, strObs As String
+        Dim strNav, strGlonass, strObs As String
         Dim strQuote As String = Chr(34)
 
         ' The hidden checkbox is only checked after a file search found at least one file.
@@ -78,11 +78,11 @@ Public Class Form1
                     strLeft = Strings.Left(strFile, Len(strFile) - 4)
                     ' Quotes keep paths with spaces intact inside the batch file.
                     strNav = strQuote & strLeft & "." & strYear & "n" & strQuote
-                    StrGar = strQuote & strLeft & "." & strYear & "g" & strQuote
+                    strGlonass = strQuote & strLeft & "." & strYear & "g" & strQuote
                     strObs = strQuote & strLeft & "." & strYear & "o" & strQuote
                     ' The observation output is teqc's standard output, redirected into the .o
                     ' file.
-                    strCmd = "teqc -lei mdb +nav " & strNav & "," & StrGar & " " & strQuote & strFile & strQuote & " > " & strObs
+                    strCmd = "teqc -lei mdb +nav " & strNav & "," & strGlonass & " " & strQuote & strFile & strQuote & " > " & strObs
                     sendit(strCmd)
                     strCmd = "zipit " & strObs
                     sendZip(strCmd)
