@@ -8,10 +8,7 @@ Public Class Form1
     End Sub
 
     Private Sub cmdGetFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGetFolder.Click
-        Dim dr As DialogResult
-        dr = FolderBrowserDialog1.ShowDialog
-
-        If dr = Windows.Forms.DialogResult.OK Then
+        If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtDirStart.Text = FolderBrowserDialog1.SelectedPath
         End If
 
